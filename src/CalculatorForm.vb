@@ -59,7 +59,7 @@ Public Class CalculatorForm
             ' failure, and a blank one means result.pdf is expected in the folder.
             Dim ErrorOut As String = Proc.StandardError.ReadLine
             If String.IsNullOrWhiteSpace(ErrorOut) Then
-                OpenFileWithDefaultProgram(SaveFolderBrowserDialog.SelectedPath & "\result.pdf")
+                OpenFileWithDefaultProgram(IO.Path.Combine(SaveFolderBrowserDialog.SelectedPath, "result.pdf"))
             Else ' if there is an error
                 MessageBox.Show(ErrorOut)
             End If
@@ -97,8 +97,12 @@ Public Class CalculatorForm
     ''' </summary>
     ''' <param name="FilePath">Path to the file.</param>
     Private Sub OpenFileWithDefaultProgram(ByVal FilePath As String)
-        ' Starting a file path opens it with its associated program.
-        Process.Start(FilePath)
+        ' Starting a file path opens it with its associated program; on Unix, xdg-open does that.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", """" & FilePath & """")
+        Else
+            Process.Start(FilePath)
+        End If
     End Sub
 
     ''' <summary>
