@@ -32,11 +32,16 @@ Public Class CalculateTests
         Return If(IO.File.Exists(Result), IO.File.ReadAllText(Result), "")
     End Function
 
+    Private Function WithSides3And4() As CalculatorForm
+        Dim Form As New CalculatorForm
+        Form.SideTextBox1.Text = "3"
+        Form.SideTextBox2.Text = "4"
+        Return Form
+    End Function
+
     <Fact>
     Public Sub RightTriangleWritesResultAndOpensIt()
-        Using Form As New CalculatorForm
-            Form.SideTextBox1.Text = "3"
-            Form.SideTextBox2.Text = "4"
+        Using Form As CalculatorForm = WithSides3And4()
             Form.AngleTextBox3.Text = "90"
             Dim Result As String = Calculate(Form)
             Assert.Contains("(c = 5.00)", Result)
@@ -52,9 +57,7 @@ Public Class CalculateTests
 
     <Fact>
     Public Sub UnitAndPrecisionReachTheResult()
-        Using Form As New CalculatorForm
-            Form.SideTextBox1.Text = "3"
-            Form.SideTextBox2.Text = "4"
+        Using Form As CalculatorForm = WithSides3And4()
             For Each Row In {(Form.AngleUnitRadioButton2, "100", 1, "(A = 41.0)"), (Form.AngleUnitRadioButton3, "1.5707963267949", 4, "(A = 0.6435)"), (Form.AngleUnitRadioButton1, "90", 0, "(A = 37)")}
                 Row.Item1.Checked = True
                 Form.AngleTextBox3.Text = Row.Item2
@@ -66,9 +69,7 @@ Public Class CalculateTests
 
     <Fact>
     Public Sub SpecialCharactersAreRemovedFromValues()
-        Using Form As New CalculatorForm
-            Form.SideTextBox1.Text = "3"
-            Form.SideTextBox2.Text = "4"
+        Using Form As CalculatorForm = WithSides3And4()
             Form.AngleTextBox3.Text = "9&|<>^""%0"
             Assert.Contains("(c = 5.00)", Calculate(Form))
         End Using
@@ -76,9 +77,7 @@ Public Class CalculateTests
 
     <Fact>
     Public Sub ErrorLineIsShownAndNothingOpened()
-        Using Form As New CalculatorForm
-            Form.SideTextBox1.Text = "3"
-            Form.SideTextBox2.Text = "4"
+        Using Form As CalculatorForm = WithSides3And4()
             Dim Message As String = Nothing
             Assert.Equal("", Calculate(Form, Message))
             Assert.Equal("Three values are needed, 2 given.", Message)
