@@ -8,17 +8,20 @@ Public Class CalculatorForm
     ''' </summary>
     Public Sub RequestCalculation()
         CalculateButton.Enabled = False ' do not allow concurrent instances
-        If SaveFolderBrowserDialog.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            Dim SelectedFolder As String = SaveFolderBrowserDialog.SelectedPath
-            ' OrElse short-circuits, so the confirmation dialog appears only for a folder that
-            ' already holds files.
-            If IsFolderEmpty(SelectedFolder) OrElse _
-                NonEmptyFolderDialog.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                '! execution point of the program
-                ExecuteCalculation()
+        Try
+            If SaveFolderBrowserDialog.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                Dim SelectedFolder As String = SaveFolderBrowserDialog.SelectedPath
+                ' OrElse short-circuits, so the confirmation dialog appears only for a folder that
+                ' already holds files.
+                If IsFolderEmpty(SelectedFolder) OrElse _
+                    NonEmptyFolderDialog.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                    '! execution point of the program
+                    ExecuteCalculation()
+                End If
             End If
-        End If
-        CalculateButton.Enabled = True ' enable button after execution end
+        Finally
+            CalculateButton.Enabled = True ' enable button after execution end
+        End Try
     End Sub
 
     ''' <summary>
@@ -42,29 +45,37 @@ Public Class CalculatorForm
             End If
         Next
         Dim Proc As New Process()
-        Proc.StartInfo.FileName = Application.StartupPath & "\calculate.bat"
-        ' Example with precision 2 and degrees: -f -p 2 -d -o "C:\out" A=30 b=5. Only filled boxes
-        ' add a Tag=value pair.
-        Proc.StartInfo.Arguments = "-f -p " & PrecisionNumericUpDown.Value & SelectedAngleUnit() & " -o """ & _
-            Me.SaveFolderBrowserDialog.SelectedPath & """" & Arguments '! this line is crucial
-        Proc.StartInfo.UseShellExecute = False
-        Proc.StartInfo.CreateNoWindow = True
-        Proc.StartInfo.RedirectStandardOutput = True
-        Proc.StartInfo.RedirectStandardError = True
-        Proc.Start()
-        If Not Proc.WaitForExit(60000) Then
-            MessageBox.Show("Error: The calculation has reached timeout of 60 seconds.")
-        Else
-            ' Only the first line of standard error is read; any non-blank first line counts as
-            ' failure, and a blank one means result.pdf is expected in the folder.
-            Dim ErrorOut As String = Proc.StandardError.ReadLine
-            If String.IsNullOrWhiteSpace(ErrorOut) Then
-                OpenFileWithDefaultProgram(IO.Path.Combine(SaveFolderBrowserDialog.SelectedPath, "result.pdf"))
-            Else ' if there is an error
-                MessageBox.Show(ErrorOut)
+        Try
+            Proc.StartInfo.FileName = Application.StartupPath & "\calculate.bat"
+            ' Example with precision 2 and degrees: -f -p 2 -d -o "C:\out" A=30 b=5. Only filled boxes
+            ' add a Tag=value pair.
+            Proc.StartInfo.Arguments = "-f -p " & PrecisionNumericUpDown.Value & SelectedAngleUnit() & " -o """ & _
+                Me.SaveFolderBrowserDialog.SelectedPath & """" & Arguments '! this line is crucial
+            Proc.StartInfo.UseShellExecute = False
+            Proc.StartInfo.CreateNoWindow = True
+            Proc.StartInfo.RedirectStandardOutput = True
+            Proc.StartInfo.RedirectStandardError = True
+            Proc.Start()
+            ' Both outputs are read while the script runs, so that a full pipe cannot stop it.
+            Proc.StandardOutput.ReadToEndAsync()
+            Dim ErrorText As Threading.Tasks.Task(Of String) = Proc.StandardError.ReadToEndAsync()
+            If Not Proc.WaitForExit(60000) Then
+                Proc.Kill()
+                MessageBox.Show("Error: The calculation has reached timeout of 60 seconds.")
+            Else
+                ' Only the first line of standard error counts; any non-blank first line counts as
+                ' failure, and a blank one means result.pdf is expected in the folder.
+                Dim ErrorOut As String = New IO.StringReader(ErrorText.Result).ReadLine
+                If String.IsNullOrWhiteSpace(ErrorOut) Then
+                    OpenFileWithDefaultProgram(IO.Path.Combine(SaveFolderBrowserDialog.SelectedPath, "result.pdf"))
+                Else ' if there is an error
+                    MessageBox.Show(ErrorOut)
+                End If
             End If
-        End If
-        Me.UseWaitCursor = False
+        Finally
+            Proc.Dispose()
+            Me.UseWaitCursor = False
+        End Try
     End Sub
 
     ''' <summary>

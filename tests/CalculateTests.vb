@@ -1,6 +1,8 @@
 Public Class CalculateTests
+    Implements IDisposable
     Private ReadOnly Folder As String = NewFolder()
     Private ReadOnly Opened As String
+    Private ReadOnly Script As String = IO.Path.Combine(Application.StartupPath, "calculate.bat")
 
     ''' <summary>
     ''' Puts a stand-in for xdg-open first on PATH: it writes the path that it is handed into Opened.
@@ -8,9 +10,29 @@ Public Class CalculateTests
     Public Sub New()
         Dim Bin As String = NewFolder()
         Opened = IO.Path.Combine(Bin, "opened")
-        IO.File.WriteAllText(IO.Path.Combine(Bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" > """ & Opened & """" & vbLf)
-        Process.Start("chmod", "+x " & Bin & "/xdg-open").WaitForExit()
+        WriteScript(IO.Path.Combine(Bin, "xdg-open"), "echo ""$1"" > """ & Opened & """")
         Environment.SetEnvironmentVariable("PATH", Bin & ":" & Environment.GetEnvironmentVariable("PATH"))
+    End Sub
+
+    Private Shared Sub WriteScript(ByVal Path As String, ByVal Text As String)
+        IO.File.WriteAllText(Path, "#!/bin/sh" & vbLf & Text & vbLf)
+        Process.Start("chmod", "+x " & Path).WaitForExit()
+    End Sub
+
+    ''' <summary>
+    ''' Moves calculate.bat to calculate.bat.real and puts a script of Text in its place (none for
+    ''' Nothing); Dispose puts it back.
+    ''' </summary>
+    Private Sub ReplaceScript(ByVal Text As String)
+        IO.File.Move(Script, Script & ".real")
+        If Text IsNot Nothing Then WriteScript(Script, Text)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If IO.File.Exists(Script & ".real") Then
+            IO.File.Delete(Script)
+            IO.File.Move(Script & ".real", Script)
+        End If
     End Sub
 
     ''' <summary>
@@ -52,6 +74,28 @@ Public Class CalculateTests
                 Threading.Thread.Sleep(100)
             Next
             Assert.Equal(IO.Path.Combine(Folder, "result.pdf"), IO.File.ReadAllText(Opened).Trim())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OutputBeyondThePipeBufferDoesNotStopTheCalculation()
+        ReplaceScript("head -c 100000 /dev/zero" & vbLf & "exec ""$0.real"" ""$@""")
+        Using Form As CalculatorForm = WithSides3And4()
+            Form.AngleTextBox3.Text = "90"
+            Assert.Contains("(c = 5.00)", Calculate(Form))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MissingScriptLeavesButtonAndCursorAsBefore()
+        ReplaceScript(Nothing)
+        Using Form As CalculatorForm = WithSides3And4()
+            Form.SaveFolderBrowserDialog.SelectedPath = Folder
+            Using WhenOpen("DialogForm", Sub(Dialog) Dialog.DialogResult = DialogResult.OK)
+                Assert.Throws(Of ComponentModel.Win32Exception)(Sub() Form.RequestCalculation())
+            End Using
+            Assert.True(Form.CalculateButton.Enabled)
+            Assert.False(Form.UseWaitCursor)
         End Using
     End Sub
 
