@@ -31,8 +31,7 @@ Public Class CalculatorForm
         Me.UseWaitCursor = True ' set hourglass cursor
         Dim Arguments As String = ""
         Dim TextBoxes() As TextBox = New TextBox() {AngleTextBox1, AngleTextBox2, AngleTextBox3, SideTextBox1, SideTextBox2, SideTextBox3}
-        ' The bounds must match the six boxes in the array.
-        For i As Integer = 0 To 5
+        For i As Integer = 0 To TextBoxes.Length - 1
             If Not String.IsNullOrWhiteSpace(TextBoxes(i).Text) Then
                 Dim Value As String = TextBoxes(i).Text
                 ' cmd gives these characters special meaning when the batch file reads its
